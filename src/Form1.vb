@@ -36,12 +36,10 @@ Public Class Form1
         ' links page and the video page take this same extension.
         kakutyou = Path.GetExtension(myStream)
         templa = TextBox1.Text
-        ' Cuts the path at its last backslash, leaving the folder without a trailing one. Example:
-        ' "C:\tpl\index.html" gives "C:\tpl". The SiteMapTemplate, LinksTemplate and video
+        ' Cuts the path at its last backslash or slash, leaving the folder without a trailing one.
+        ' Example: "C:\tpl\index.html" gives "C:\tpl". The SiteMapTemplate, LinksTemplate and video
         ' templates are read from this folder.
         finditi4 = templa.LastIndexOfAny(findmozi3)
-        ' LastIndexOfAny returns -1 when there is no backslash, and Remove then throws; paths from
-        ' the dialog always have one.
         foruda2 = templa.Remove(finditi4, templa.Length - finditi4)
     End Sub
 
@@ -129,10 +127,10 @@ Public Class Form1
     Dim article As String
     Dim templa As String
     ''' <summary>
-    ''' The String converts to a one-element Char array holding the backslash, as LastIndexOfAny
+    ''' The String converts to a Char array holding the backslash and the slash, as LastIndexOfAny
     ''' requires.
     ''' </summary>
-    Dim findmozi3() As Char = "\"
+    Dim findmozi3() As Char = "\/"
     Dim finditi4 As Integer
     Dim foruda2 As String
     Dim finditi3 As Integer
@@ -830,7 +828,7 @@ Public Class Form1
 
             ' Requires header.Image to be set by Button3; the image is saved under its original
             ' file name in the output folder.
-            header.Image.Save(foruda3 & "\" & websitesub & "\" & namep)
+            header.Image.Save(Path.Combine(foruda3, websitesub, namep))
 
 
             MessageBox.Show("保存が完了しました。", "保存完了")
@@ -866,7 +864,7 @@ Public Class Form1
         ' image.
         namep = Dir(foruda & "\*.jpg")
 
-        header.Image = System.Drawing.Image.FromFile(namep)
+        header.Image = System.Drawing.Image.FromFile(Path.Combine(foruda, namep))
         ' Width and height are stored here and written into every page in place of width=750 and
         ' height=150.
         picw = header.Image.Width
@@ -878,7 +876,7 @@ Public Class Form1
     Private Sub ヘルプデスクToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ヘルプデスクToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.helpdesk.example/helpdesk/index.php")
     End Sub
-    Private Sub 終了ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 終了ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了ToolStripMenuItem.Click
         Dim Result As DialogResult
         Result = MessageBox.Show("アプリケーションを終了します。よろしいですか？", "終了確認", MessageBoxButtons.YesNo)
         Select Case Result
