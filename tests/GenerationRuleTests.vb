@@ -19,7 +19,7 @@ Public Class GenerationRuleTests
                 site.Form.TextBox2.Clear()
                 Assert.Equal({"実行エラー"}, site.Generate())
                 Assert.False(Directory.Exists(site.Output))
-                Assert.True(File.Exists(Path.Combine(site.Root, "out", "site.dat")))
+                Assert.True(File.Exists(site.OutputFile))
             End Sub)
     End Sub
 

@@ -58,7 +58,7 @@ Public Class JobTests
         OnOwnThread(
             Sub()
                 Dim site As New Site()
-                Dim target = Path.Combine(site.Root, "out", "site.dat")
+                Dim target = site.OutputFile
                 Pick(site.Form.SaveFileDialog3, target, AddressOf site.Form.Button4.PerformClick)
                 Assert.Equal(target, site.Form.TextBox8.Text)
                 Assert.True(File.Exists(target))
@@ -78,7 +78,7 @@ Public Class JobTests
                     Assert.DoesNotContain("%%", File.ReadAllText(page))
                 Next
                 Assert.Contains("first line<BR>", site.Page("1.html") & site.Page("2.html") & site.Page("3.html"))
-                Assert.False(File.Exists(Path.Combine(site.Root, "out", "site.dat")))
+                Assert.False(File.Exists(site.OutputFile))
             End Sub)
     End Sub
 
@@ -87,11 +87,12 @@ Public Class JobTests
         OnOwnThread(
             Sub()
                 Dim site As New Site()
-                For Each box In Fields(site.Form).Concat({site.Form.TextBox1, site.Form.TextBox7, site.Form.TextBox8})
+                Dim boxes = Fields(site.Form).Concat({site.Form.TextBox1, site.Form.TextBox7, site.Form.TextBox8}).ToArray()
+                For Each box In boxes
                     box.Text = "filled"
                 Next
                 site.Form.新規作成ToolStripMenuItem.PerformClick()
-                Assert.All(Fields(site.Form).Concat({site.Form.TextBox1, site.Form.TextBox7, site.Form.TextBox8}), Sub(box) Assert.Equal("", box.Text))
+                Assert.All(boxes, Sub(box) Assert.Equal("", box.Text))
             End Sub)
     End Sub
 

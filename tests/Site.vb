@@ -20,6 +20,13 @@ Friend Class Site
         End Get
     End Property
 
+    ''' <summary>The file named in 出力先選択; its folder is the output root.</summary>
+    Public ReadOnly Property OutputFile As String
+        Get
+            Return Path.Combine(Root, "out", "site.dat")
+        End Get
+    End Property
+
     Public ReadOnly Property Output As String
         Get
             Return Path.Combine(Root, "out", "site")
@@ -48,7 +55,7 @@ Friend Class Site
     Sub Fill()
         Pick(Form.OpenFileDialog1, Path.Combine(Templates, "index.html"), AddressOf Form.Button1.PerformClick)
         Pick(Form.OpenFileDialog2, Directory.GetFiles(Articles, "*.txt")(0), AddressOf Form.Button3.PerformClick)
-        Pick(Form.SaveFileDialog3, Path.Combine(Root, "out", "site.dat"), AddressOf Form.Button4.PerformClick)
+        Pick(Form.SaveFileDialog3, OutputFile, AddressOf Form.Button4.PerformClick)
         Form.TextBox2.Text = "keyword"
         Form.TextBox3.Text = "pub-1"
         Form.TextBox12.Text = "channel-1"
