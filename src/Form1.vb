@@ -945,6 +945,7 @@ Public Class Form1
         AdTextBox4.Clear()
         If OpenFileDialog3.ShowDialog() = Windows.Forms.DialogResult.OK Then
             mystream11 = OpenFileDialog3.FileName
+            mystream10 = mystream11
         Else
             Exit Sub
         End If
@@ -1005,8 +1006,8 @@ Public Class Form1
 
     Private Sub 上書き保存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 上書き保存ToolStripMenuItem.Click
 
-        ' Uses the same ten-line layout as Save As and writes to the path chosen by the last Save
-        ' As.
+        ' Uses the same ten-line layout as Save As and writes to the file chosen by the last Save
+        ' As or 開く.
         datahozon = datahozon & TextBox2.Text & Microsoft.VisualBasic.vbCrLf
         datahozon = datahozon & TextBox3.Text & Microsoft.VisualBasic.vbCrLf
         datahozon = datahozon & TextBox12.Text & vbCrLf

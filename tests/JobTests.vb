@@ -97,7 +97,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub OpenReadsBackTheTenFieldsOfASavedFile()
+    Sub OpenReadsBackTheTenFieldsOfASavedFileThatOverwriteSaveRewrites()
         OnOwnThread(
             Sub()
                 Dim site As New Site()
@@ -113,6 +113,9 @@ Public Class JobTests
                 Pick(other.OpenFileDialog3, file, AddressOf other.開くToolStripMenuItem.PerformClick)
                 Assert.Equal(values, Fields(other).Select(Function(box) box.Text))
                 Assert.True(other.上書き保存ToolStripMenuItem.Enabled)
+                other.TextBox2.Text = "changed"
+                other.上書き保存ToolStripMenuItem.PerformClick()
+                Assert.Equal("changed", IO.File.ReadAllLines(file)(0))
             End Sub)
     End Sub
 
