@@ -826,9 +826,9 @@ Public Class Form1
             Print(FileNum8, Textphp.Text)
             FileClose()
 
-            ' Requires header.Image to be set by Button3; the image is saved under its original
-            ' file name in the output folder.
-            header.Image.Save(Path.Combine(foruda3, websitesub, namep))
+            ' header.Image is set by Button3 when the article folder holds a .jpg; the image is
+            ' saved under its original file name in the output folder.
+            If namep <> "" Then header.Image.Save(Path.Combine(foruda3, websitesub, namep))
 
 
             MessageBox.Show("保存が完了しました。", "保存完了")
@@ -861,14 +861,16 @@ Public Class Form1
         finditi3 = article.LastIndexOfAny(findmozi3)
         foruda = article.Remove(finditi3, article.Length - finditi3)
         ' Dir returns the first .jpg it finds in the article folder; that file becomes the header
-        ' image.
+        ' image. With no .jpg there Dir returns "" and no header image is loaded.
         namep = Dir(foruda & "\*.jpg")
 
-        header.Image = System.Drawing.Image.FromFile(Path.Combine(foruda, namep))
-        ' Width and height are stored here and written into every page in place of width=750 and
-        ' height=150.
-        picw = header.Image.Width
-        pich = header.Image.Height
+        If namep <> "" Then
+            header.Image = System.Drawing.Image.FromFile(Path.Combine(foruda, namep))
+            ' Width and height are stored here and written into every page in place of width=750 and
+            ' height=150.
+            picw = header.Image.Width
+            pich = header.Image.Height
+        End If
     End Sub
     Private Sub バージョン情報ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バージョン情報ToolStripMenuItem.Click
         MessageBox.Show("Verは2.4です。", "バージョン情報")

@@ -138,4 +138,17 @@ Public Class GenerationRuleTests
                 Next
             End Sub)
     End Sub
+
+    <Fact>
+    Sub ArticleFolderWithoutJpgWritesTheSiteWithoutHeaderImage()
+        OnOwnThread(
+            Sub()
+                Dim site As New Site("a.txt", "text")
+                File.Delete(Path.Combine(site.Articles, "top.jpg"))
+                site.Fill()
+                Assert.Equal({"保存完了"}, site.Generate())
+                Assert.Empty(Directory.GetFiles(site.Output, "*.jpg"))
+                Assert.Contains("<img src="""" ", site.Page("1.html"))
+            End Sub)
+    End Sub
 End Class
