@@ -803,13 +803,13 @@ Public Class Form1
                 ' Picks one page per lock period. Example: time() = 1,000,000, 86400 per period
                 ' and 5 pages gives intval(11.57) = 11, 11 % 5 = 1, so $filename[1] = '2' plus the
                 ' extension. After the loop sablogadress2 holds counta, which is the modulus.
-                sa14 = "$randpos = (intval(time() / $lockperiod)) % " & sablogadress2 & ";" & vbNewLine & "$filepath =" & Chr(34) & websiteURL & Chr(34) & "." & Chr(34) & websitesub & "/" & Chr(34) & ".$filename[$randpos];" & vbNewLine & "include $filepath;" & vbNewLine & "?>" & vbNewLine
+                sa14 = "$randpos = (intval(time() / $lockperiod)) % " & sablogadress2 & ";" & vbNewLine & "$filepath =" & Chr(34) & websiteURL & "/" & Chr(34) & "." & Chr(34) & websitesub & "/" & Chr(34) & ".$filename[$randpos];" & vbNewLine & "include $filepath;" & vbNewLine & "?>" & vbNewLine
                 Textphp.Text &= sa14
 
             Else
                 sa15 = "<?php" & vbNewLine & vbNewLine
                 Textphp.Text &= sa15
-                sa11 = "$filepath = " & Chr(34) & websiteURL & Chr(34) & "." & Chr(34) & websitesub & "/" & Chr(34) & "." & Chr(34) & "SiteMap" & kakutyou & Chr(34) & ";" & vbNewLine & vbNewLine
+                sa11 = "$filepath = " & Chr(34) & websiteURL & "/" & Chr(34) & "." & Chr(34) & websitesub & "/" & Chr(34) & "." & Chr(34) & "SiteMap" & kakutyou & Chr(34) & ";" & vbNewLine & vbNewLine
                 Textphp.Text &= sa11
                 sa13 = "include $filepath;" & vbNewLine & vbNewLine
                 Textphp.Text &= sa13

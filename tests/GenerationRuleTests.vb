@@ -24,8 +24,8 @@ Public Class GenerationRuleTests
     End Sub
 
     <Theory>
-    <InlineData(0, "$filename[1] = '2.html';" & vbCrLf & "$randpos = (intval(time() / $lockperiod)) % 2;", "SiteMap")>
-    <InlineData(1, """site/"".""SiteMap.html"";" & vbCrLf, "$randpos")>
+    <InlineData(0, "$filename[1] = '2.html';" & vbCrLf & "$randpos = (intval(time() / $lockperiod)) % 2;" & vbCrLf & "$filepath =""http://www.site.example/"".""site/"".$filename[$randpos];", "SiteMap")>
+    <InlineData(1, "$filepath = ""http://www.site.example/"".""site/"".""SiteMap.html"";" & vbCrLf, "$randpos")>
     Sub IndexModePicksRandomPageOrSiteMap(mode As Integer, expected As String, absent As String)
         OnOwnThread(
             Sub()
