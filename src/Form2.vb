@@ -18,10 +18,9 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles LinkClicked, so it runs only when the user clicks a detected
-    ''' link in the read-only box.
+    ''' Runs only when the user clicks a detected link in the read-only box.
     ''' </summary>
-    Private Sub RichTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
+    Private Sub RichTextBox1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
         ' Process.Start passes the link text to the shell, which opens it in the default browser.
         System.Diagnostics.Process.Start(e.LinkText)
     End Sub
