@@ -380,7 +380,6 @@ Public Class Form1
             Next
             Dim storage As String
             Dim counta As Integer
-            Dim La As Integer
             Dim cd5 As String
             Textsyoki.Clear()
             Textsounyu.Clear()
@@ -388,10 +387,9 @@ Public Class Form1
             ' count, so pages 1 to counta exist in the output folder.
             i -= 1
             counta = i
-            La = i
             ' Walks the pages from counta down to 1, because i is decremented at the end of each
             ' pass, rewriting each page in place with its random links.
-            For x = 1 To La Step 1
+            For x = 1 To counta
 
                 myStream3 = foruda3 & "\" & websitesub & "\" & i & kakutyou
                 FileNum3 = FreeFile()
@@ -406,7 +404,7 @@ Public Class Form1
                 ' Runs counta + 8 times; with 5 pages that is 13 picks. Each Replace uses count 1,
                 ' so only the first remaining %%pagetitle%% and %%pagelink%% are filled per pick,
                 ' and any placeholders past that number stay in the page as written.
-                For ra = 1 To 0 + (9 + counta) - 1 Step 1
+                For ra = 1 To counta + 8
                     Randomize()
                     ' Int(Rnd() * counta) gives 0 to counta - 1. A page can link to itself and the
                     ' same page can appear more than once.
@@ -460,7 +458,7 @@ Public Class Form1
 
             ' The site map lists every page in page order: page s + 1 is linked with title
             ' titlehozon(s).
-            For s = 0 + 0 To counta - 1 Step 1
+            For s = 0 To counta - 1
                 linkpagetitles = s + 1
                 storage = titlehozon(s)
                 smplink = "<a href=" & linkpagetitles & kakutyou & ">" & storage & "</a><BR><BR>"
@@ -584,7 +582,7 @@ Public Class Form1
             ' The links page gets counta + 8 random page links in the same way as the article
             ' pages. With no .txt files titlehozon is never set, so this needs at least one
             ' article.
-            For ra = 1 + 0 To 0 + (9 + counta) - 1 Step 1
+            For ra = 1 To counta + 8
                 Randomize()
                 strnumber = Int(Rnd() * counta)
 
@@ -791,7 +789,7 @@ Public Class Form1
                 sa11 = "$filename = array ();" & vbNewLine
                 Textphp.Text &= sa11
 
-                For d1 = 0 + 0 To 0 + counta - 1 Step 1
+                For d1 = 0 To counta - 1
                     d2 = d1 + 1
                     sablogadress = d1
                     sablogadress2 = d2
