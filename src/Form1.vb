@@ -181,18 +181,10 @@ Public Class Form1
             For Each fromfile In Directory.GetFiles(foruda, "*.txt")
 
 
-                Dim location As String
-                Dim test1 As String
-                Dim test2 As String
-                location = fromfile
-                test1 = Path.GetFileNameWithoutExtension(foruda & "*.txt")
-                test2 = Nothing
-                test2 &= location & Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
                 FileNum2 = FreeFile()
 
-                FileOpen(FileNum2, test2, OpenMode.Input)
-                test1 = test2
-                fnamek = Path.GetFileNameWithoutExtension(test1)
+                FileOpen(FileNum2, fromfile, OpenMode.Input)
+                fnamek = Path.GetFileNameWithoutExtension(fromfile)
                 Do While Not EOF(FileNum2)
                     strBuff2 = LineInput(FileNum2)
                     Textsounyu.Text &= strBuff2 & vbNewLine
@@ -203,7 +195,7 @@ Public Class Form1
                 websitesub = TextBox6.Text
                 ' weburl is the site URL plus "/" and the subfolder; it fills %%home%% on every
                 ' page.
-                weburl = (websiteURL & "/" & websitesub)
+                weburl = websiteURL & "/" & websitesub
                 ' The output subfolder is created on every pass; creating a folder that already
                 ' exists does nothing.
                 Directory.CreateDirectory(foruda3 & "\" & websitesub)
@@ -217,16 +209,8 @@ Public Class Form1
                 Dim cd4 As String = Nothing
                 Dim str As String = Nothing
                 Dim sr As StringReader
-                Dim sr2 As StringReader
-                Dim sr3 As StringReader
-                Dim Syutokumoji As String
                 sr = New StringReader(Textsounyu.Text)
-                sr2 = New StringReader(Textsounyu.Text)
-                sr3 = New StringReader(Textsounyu.Text)
                 Dim syutokustart As Integer
-                Syutokumoji = sr2.ReadLine()
-                Dim korakora As Char() = " "
-                Dim korakore As Char() = "http://"
                 Textsyoki.HideSelection = True
                 ' Textsyoki holds an unfilled copy of the template at this point. The article file
                 ' name, without extension, becomes the page title.
@@ -239,7 +223,7 @@ Public Class Form1
                 Textsyoki.Text = cd1
                 While sr.Peek > -1
                     str = sr.ReadLine()
-                    syutokustart = str.IndexOf(korakore)
+                    syutokustart = str.IndexOf("http://")
                     If System.Text.RegularExpressions.Regex.IsMatch(str, "http://") Then
                         ccd = str.Substring(syutokustart)
 
@@ -282,7 +266,7 @@ Public Class Form1
                 Textsyoki.Text = amazonidss
 
                 webd = Replace(Textsyoki.Text, "%%webdomain%%", websiteURL, 1, -1, CompareMethod.Binary)
-                Textsyoki.Text = (webd)
+                Textsyoki.Text = webd
 
                 add1 = Replace(Textsyoki.Text, "%%addon1%%", AdTextBox1.Text, 1, -1, CompareMethod.Binary)
                 Textsyoki.Text = add1
@@ -330,10 +314,10 @@ Public Class Form1
                 End If
 
                 videos = Replace(Textsyoki.Text, "%%video%%", "video" & kakutyou, 1, -1, CompareMethod.Binary)
-                Textsyoki.Text = (videos)
+                Textsyoki.Text = videos
 
                 strkakunou11 = Replace(Textsyoki.Text, "%%home%%", weburl, 1, -1, CompareMethod.Binary)
-                Textsyoki.Text = (strkakunou11)
+                Textsyoki.Text = strkakunou11
                 ' The template has to contain exactly "height=150" and "width=750"; these are
                 ' replaced by the header image size. Example: an 800 x 120 image gives height=120
                 ' and width=800.
@@ -410,7 +394,6 @@ Public Class Form1
                     ' same page can appear more than once.
                     strnumber = Int(Rnd() * counta)
 
-                    storage = titlehozon(strnumber)
                     ' The link number is the pick plus one, because page k was written from
                     ' titlehozon(k - 1). Example: a pick of 2 links to "3" & kakutyou with the
                     ' third article's title.
@@ -437,8 +420,6 @@ Public Class Form1
             Dim sitemap As String
             sitemap = Nothing
             Dim smplink As String
-            Dim coutto As Integer
-            coutto = counta
             Dim pragetit As String
             Dim linkpagetitles As String
             mystream4 = foruda2 & "\SiteMapTemplate" & kakutyou
@@ -498,13 +479,13 @@ Public Class Form1
 
             End If
             videos = Replace(Textsitemap.Text, "%%video%%", "video" & kakutyou, 1, -1, CompareMethod.Binary)
-            Textsitemap.Text = (videos)
+            Textsitemap.Text = videos
 
             strkakunou11 = Replace(Textsitemap.Text, "%%home%%", weburl, 1, -1, CompareMethod.Binary)
-            Textsitemap.Text = (strkakunou11)
+            Textsitemap.Text = strkakunou11
 
             webd = Replace(Textsitemap.Text, "%%webdomain%%", websiteURL, 1, -1, CompareMethod.Binary)
-            Textsitemap.Text = (webd)
+            Textsitemap.Text = webd
 
             googleidss = Replace(Textsitemap.Text, "%%googleid%%", googleids, 1, -1, CompareMethod.Binary)
             Textsitemap.Text = googleidss
@@ -638,7 +619,7 @@ Public Class Form1
             End If
 
             videos = Replace(Textlinkp.Text, "%%video%%", "video" & kakutyou, 1, -1, CompareMethod.Binary)
-            Textlinkp.Text = (videos)
+            Textlinkp.Text = videos
 
             webd = Replace(Textlinkp.Text, "%%webdomain%%", websiteURL, 1, -1, CompareMethod.Binary)
             Textlinkp.Text = webd
@@ -688,7 +669,7 @@ Public Class Form1
             Textvideo.Text = videc
 
             strkakunou11 = Replace(Textvideo.Text, "%%home%%", weburl, 1, -1, CompareMethod.Binary)
-            Textvideo.Text = (strkakunou11)
+            Textvideo.Text = strkakunou11
 
             picsh = Replace(Textvideo.Text, "height=150", "height=" & pichp, 1, -1, CompareMethod.Binary)
             Textvideo.Text = picsh
@@ -730,7 +711,7 @@ Public Class Form1
                 End If
             End If
             videos = Replace(Textvideo.Text, "%%video%%", "video" & kakutyou, 1, -1, CompareMethod.Binary)
-            Textvideo.Text = (videos)
+            Textvideo.Text = videos
 
 
             Dim titleve As String
@@ -776,8 +757,6 @@ Public Class Form1
             Dim sa14 As String = Nothing
             Dim d1 As Integer
             Dim d2 As Integer
-            Dim sablogadress As String = Nothing
-            Dim sablogadress2 As String = Nothing
 
 
             ' Index 0 is the random mode listed first in ComboBox1. Any other index writes an
@@ -791,17 +770,15 @@ Public Class Form1
 
                 For d1 = 0 To counta - 1
                     d2 = d1 + 1
-                    sablogadress = d1
-                    sablogadress2 = d2
-                    sa13 = "$filename[" & sablogadress & "] = '" & sablogadress2 & kakutyou & "';" & vbNewLine
+                    sa13 = "$filename[" & d1 & "] = '" & d2 & kakutyou & "';" & vbNewLine
                     Textphp.Text &= sa13
 
                 Next
 
                 ' Picks one page per lock period. Example: time() = 1,000,000, 86400 per period
                 ' and 5 pages gives intval(11.57) = 11, 11 % 5 = 1, so $filename[1] = '2' plus the
-                ' extension. After the loop sablogadress2 holds counta, which is the modulus.
-                sa14 = "$randpos = (intval(time() / $lockperiod)) % " & sablogadress2 & ";" & vbNewLine & "$filepath =" & Chr(34) & websiteURL & "/" & Chr(34) & "." & Chr(34) & websitesub & "/" & Chr(34) & ".$filename[$randpos];" & vbNewLine & "include $filepath;" & vbNewLine & "?>" & vbNewLine
+                ' extension.
+                sa14 = "$randpos = (intval(time() / $lockperiod)) % " & counta & ";" & vbNewLine & "$filepath =" & Chr(34) & websiteURL & "/" & Chr(34) & "." & Chr(34) & websitesub & "/" & Chr(34) & ".$filename[$randpos];" & vbNewLine & "include $filepath;" & vbNewLine & "?>" & vbNewLine
                 Textphp.Text &= sa14
 
             Else
