@@ -879,16 +879,16 @@ Public Class Form1
         ' The settings file is ten lines in this fixed order: keyword, Google ID, Google channel,
         ' Amazon ID, site URL, subfolder, add-ons 1 to 4. The open handler reads them back by
         ' position, so both must change together.
-        datahozon = datahozon & TextBox2.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & TextBox3.Text & Microsoft.VisualBasic.vbCrLf
+        datahozon = datahozon & TextBox2.Text & vbCrLf
+        datahozon = datahozon & TextBox3.Text & vbCrLf
         datahozon = datahozon & TextBox12.Text & vbCrLf
-        datahozon = datahozon & TextBox4.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & TextBox5.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & TextBox6.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox1.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox2.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox3.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox4.Text & Microsoft.VisualBasic.vbCrLf
+        datahozon = datahozon & TextBox4.Text & vbCrLf
+        datahozon = datahozon & TextBox5.Text & vbCrLf
+        datahozon = datahozon & TextBox6.Text & vbCrLf
+        datahozon = datahozon & AdTextBox1.Text & vbCrLf
+        datahozon = datahozon & AdTextBox2.Text & vbCrLf
+        datahozon = datahozon & AdTextBox3.Text & vbCrLf
+        datahozon = datahozon & AdTextBox4.Text & vbCrLf
 
         FileNum10 = FreeFile()
         FileOpen(FileNum10, mystream10, OpenMode.Output)
@@ -985,16 +985,16 @@ Public Class Form1
 
         ' Uses the same ten-line layout as Save As and writes to the file chosen by the last Save
         ' As or 開く.
-        datahozon = datahozon & TextBox2.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & TextBox3.Text & Microsoft.VisualBasic.vbCrLf
+        datahozon = datahozon & TextBox2.Text & vbCrLf
+        datahozon = datahozon & TextBox3.Text & vbCrLf
         datahozon = datahozon & TextBox12.Text & vbCrLf
-        datahozon = datahozon & TextBox4.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & TextBox5.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & TextBox6.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox1.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox2.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox3.Text & Microsoft.VisualBasic.vbCrLf
-        datahozon = datahozon & AdTextBox4.Text & Microsoft.VisualBasic.vbCrLf
+        datahozon = datahozon & TextBox4.Text & vbCrLf
+        datahozon = datahozon & TextBox5.Text & vbCrLf
+        datahozon = datahozon & TextBox6.Text & vbCrLf
+        datahozon = datahozon & AdTextBox1.Text & vbCrLf
+        datahozon = datahozon & AdTextBox2.Text & vbCrLf
+        datahozon = datahozon & AdTextBox3.Text & vbCrLf
+        datahozon = datahozon & AdTextBox4.Text & vbCrLf
 
         FileNum10 = FreeFile()
         FileOpen(FileNum10, mystream10, OpenMode.Output)
