@@ -225,7 +225,7 @@ Public Class Form1
                     str = sr.ReadLine()
                     syutokustart = str.IndexOf("http://")
                     If System.Text.RegularExpressions.Regex.IsMatch(str, "http://") Then
-                        ccd = str.Substring(syutokustart)
+                        httpaddress = str.Substring(syutokustart)
 
                         ' The %%/artlink%% marker closes the anchor; it is turned into </a> only
                         ' after the whole template has been filled.
@@ -233,7 +233,7 @@ Public Class Form1
 
                         ' Earlier lines in cd2 already had their %%arlink%% replaced, so this
                         ' Replace over the whole of cd2 only touches the line just added.
-                        alinks = Replace(cd2, "%%arlink%%", "<a href=""" & ccd & """target=_blank>", 1, -1, CompareMethod.Binary)
+                        alinks = Replace(cd2, "%%arlink%%", "<a href=""" & httpaddress & """target=_blank>", 1, -1, CompareMethod.Binary)
                         cd2 = alinks
 
                         alinks = ""
@@ -420,8 +420,8 @@ Public Class Form1
             Dim sitemap As String
             sitemap = Nothing
             Dim smplink As String
-            Dim pragetit As String
-            Dim linkpagetitles As String
+            Dim pagetitle As String
+            Dim pagenumber As String
             mystream4 = foruda2 & "\SiteMapTemplate" & kakutyou
 
             FileNum4 = FreeFile()
@@ -440,9 +440,9 @@ Public Class Form1
             ' The site map lists every page in page order: page s + 1 is linked with title
             ' titlehozon(s).
             For s = 0 To counta - 1
-                linkpagetitles = s + 1
+                pagenumber = s + 1
                 storage = titlehozon(s)
-                smplink = "<a href=" & linkpagetitles & kakutyou & ">" & storage & "</a><BR><BR>"
+                smplink = "<a href=" & pagenumber & kakutyou & ">" & storage & "</a><BR><BR>"
                 sitemap = sitemap & smplink
             Next
 
@@ -537,7 +537,7 @@ Public Class Form1
             sitemaplink = Nothing
             websitelink = Nothing
             title = Nothing
-            linkpagetitles = Nothing
+            pagenumber = Nothing
 
             mystream6 = foruda2 & "\LinksTemplate" & kakutyou
 
@@ -567,11 +567,11 @@ Public Class Form1
                 Randomize()
                 strnumber = Int(Rnd() * counta)
 
-                pragetit = titlehozon(strnumber)
-                linkpagetitles = strnumber + 1
-                websitelink = Replace(Textlinkp.Text, "%%pagetitle%%", pragetit, 1, 1, CompareMethod.Binary)
+                pagetitle = titlehozon(strnumber)
+                pagenumber = strnumber + 1
+                websitelink = Replace(Textlinkp.Text, "%%pagetitle%%", pagetitle, 1, 1, CompareMethod.Binary)
                 Textlinkp.Text = websitelink
-                websitelink = Replace(Textlinkp.Text, "%%pagelink%%", linkpagetitles & kakutyou, 1, 1, CompareMethod.Binary)
+                websitelink = Replace(Textlinkp.Text, "%%pagelink%%", pagenumber & kakutyou, 1, 1, CompareMethod.Binary)
                 Textlinkp.Text = websitelink
             Next
 
@@ -1068,7 +1068,7 @@ Public Class Form1
     Dim lineSelect As String
     Dim alinks As String
     Dim alinke As String
-    Dim ccd As String
+    Dim httpaddress As String
     Dim kakutyou As String
     Dim weburl As String
     Dim videos As String
