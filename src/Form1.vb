@@ -39,8 +39,8 @@ Public Class Form1
         ' Cuts the path at its last backslash or slash, leaving the folder without a trailing one.
         ' Example: "C:\tpl\index.html" gives "C:\tpl". The SiteMapTemplate, LinksTemplate and video
         ' templates are read from this folder.
-        finditi4 = templa.LastIndexOfAny(findmozi3)
-        foruda2 = templa.Remove(finditi4, templa.Length - finditi4)
+        templateseparator = templa.LastIndexOfAny(pathseparators)
+        templatefolder = templa.Remove(templateseparator, templa.Length - templateseparator)
     End Sub
 
     Dim FileNum2 As Integer
@@ -130,13 +130,13 @@ Public Class Form1
     ''' The String converts to a Char array holding the backslash and the slash, as LastIndexOfAny
     ''' requires.
     ''' </summary>
-    Dim findmozi3() As Char = "\/"
-    Dim finditi4 As Integer
-    Dim foruda2 As String
-    Dim finditi3 As Integer
-    Dim foruda As String
-    Dim finditi5 As Integer
-    Dim foruda3 As String
+    Dim pathseparators() As Char = "\/"
+    Dim templateseparator As Integer
+    Dim templatefolder As String
+    Dim articleseparator As Integer
+    Dim articlefolder As String
+    Dim outputseparator As Integer
+    Dim outputfolder As String
     Dim modorip As Integer
     ''' <summary>
     ''' These boxes are never added to Controls; they only serve as string buffers for templates and
@@ -178,7 +178,7 @@ Public Class Form1
             ' The page number of each article is its position in this enumeration.
             ' Directory.GetFiles does not promise any order, so page numbers need not follow file
             ' names.
-            For Each fromfile In Directory.GetFiles(foruda, "*.txt")
+            For Each fromfile In Directory.GetFiles(articlefolder, "*.txt")
 
 
                 FileNum2 = FreeFile()
@@ -198,7 +198,7 @@ Public Class Form1
                 weburl = websiteURL & "/" & websitesub
                 ' The output subfolder is created on every pass; creating a folder that already
                 ' exists does nothing.
-                Directory.CreateDirectory(foruda3 & "\" & websitesub)
+                Directory.CreateDirectory(outputfolder & "\" & websitesub)
 
                 Dim syoki As String
                 syoki = Textsyoki.Text
@@ -337,8 +337,8 @@ Public Class Form1
                 Textsyoki.Text = alinke
 
                 ' Pages are named 1, 2, 3 … plus the template's extension, inside
-                ' foruda3\websitesub.
-                myStream3 = foruda3 & "\" & websitesub & "\" & i & kakutyou
+                ' outputfolder\websitesub.
+                myStream3 = outputfolder & "\" & websitesub & "\" & i & kakutyou
                 ' i is a String, so i + 1 goes through implicit numeric conversion and is stored
                 ' back as "2", "3", and so on.
                 i = i + 1
@@ -375,7 +375,7 @@ Public Class Form1
             ' pass, rewriting each page in place with its random links.
             For x = 1 To counta
 
-                myStream3 = foruda3 & "\" & websitesub & "\" & i & kakutyou
+                myStream3 = outputfolder & "\" & websitesub & "\" & i & kakutyou
                 FileNum3 = FreeFile()
                 FileOpen(FileNum3, myStream3, OpenMode.Input)
                 Do While Not EOF(FileNum3)
@@ -422,7 +422,7 @@ Public Class Form1
             Dim smplink As String
             Dim pagetitle As String
             Dim pagenumber As String
-            mystream4 = foruda2 & "\SiteMapTemplate" & kakutyou
+            mystream4 = templatefolder & "\SiteMapTemplate" & kakutyou
 
             FileNum4 = FreeFile()
             FileOpen(FileNum4, mystream4, OpenMode.Input)
@@ -518,7 +518,7 @@ Public Class Form1
             lineSelect = Replace(Textsitemap.Text, "%%line%%", linename, 1, -1, CompareMethod.Binary)
             Textsitemap.Text = lineSelect
 
-            mystream5 = foruda3 & "\" & websitesub & "\SiteMap" & kakutyou
+            mystream5 = outputfolder & "\" & websitesub & "\SiteMap" & kakutyou
 
             FileNum5 = FreeFile()
             FileOpen(FileNum5, mystream5, OpenMode.Output)
@@ -539,7 +539,7 @@ Public Class Form1
             title = Nothing
             pagenumber = Nothing
 
-            mystream6 = foruda2 & "\LinksTemplate" & kakutyou
+            mystream6 = templatefolder & "\LinksTemplate" & kakutyou
 
             FileNum6 = FreeFile()
             FileOpen(FileNum6, mystream6, OpenMode.Input)
@@ -646,7 +646,7 @@ Public Class Form1
             lineSelect = Replace(Textlinkp.Text, "%%line%%", linename, 1, -1, CompareMethod.Binary)
             Textlinkp.Text = lineSelect
 
-            mystream7 = foruda3 & "\" & websitesub & "\links" & kakutyou
+            mystream7 = outputfolder & "\" & websitesub & "\links" & kakutyou
 
             FileNum7 = FreeFile()
             FileOpen(FileNum7, mystream7, OpenMode.Output)
@@ -654,7 +654,7 @@ Public Class Form1
 
             FileClose(FileNum7)
 
-            mystream14 = foruda2 & "\video" & kakutyou
+            mystream14 = templatefolder & "\video" & kakutyou
 
             FileNum14 = FreeFile()
             FileOpen(FileNum14, mystream14, OpenMode.Input)
@@ -743,7 +743,7 @@ Public Class Form1
             add4 = Replace(Textvideo.Text, "%%addon4%%", AdTextBox4.Text, 1, -1, CompareMethod.Binary)
             Textvideo.Text = add4
 
-            mystream15 = foruda3 & "\" & websitesub & "\video" & kakutyou
+            mystream15 = outputfolder & "\" & websitesub & "\video" & kakutyou
 
             FileNum15 = FreeFile()
             FileOpen(FileNum15, mystream15, OpenMode.Output)
@@ -795,7 +795,7 @@ Public Class Form1
             ' The file made by Button4 served only to choose the output folder and is removed
             ' before index.php is written there.
             File.Delete(mystream13)
-            mystream8 = foruda3 & "\" & websitesub & "\index.php"
+            mystream8 = outputfolder & "\" & websitesub & "\index.php"
             FileNum8 = FreeFile()
             FileOpen(FileNum8, mystream8, OpenMode.Output)
             Print(FileNum8, Textphp.Text)
@@ -803,7 +803,7 @@ Public Class Form1
 
             ' header.Image is set by Button3 when the article folder holds a .jpg; the image is
             ' saved under its original file name in the output folder.
-            If namep <> "" Then header.Image.Save(Path.Combine(foruda3, websitesub, namep))
+            If namep <> "" Then header.Image.Save(Path.Combine(outputfolder, websitesub, namep))
 
 
             MessageBox.Show("保存が完了しました。", "保存完了")
@@ -833,14 +833,14 @@ Public Class Form1
         FileOpen(FileNum9, mystream9, OpenMode.Input)
         FileClose(FileNum9)
         article = TextBox7.Text
-        finditi3 = article.LastIndexOfAny(findmozi3)
-        foruda = article.Remove(finditi3, article.Length - finditi3)
+        articleseparator = article.LastIndexOfAny(pathseparators)
+        articlefolder = article.Remove(articleseparator, article.Length - articleseparator)
         ' Dir returns the first .jpg it finds in the article folder; that file becomes the header
         ' image. With no .jpg there Dir returns "" and no header image is loaded.
-        namep = Dir(foruda & "\*.jpg")
+        namep = Dir(articlefolder & "\*.jpg")
 
         If namep <> "" Then
-            header.Image = System.Drawing.Image.FromFile(Path.Combine(foruda, namep))
+            header.Image = System.Drawing.Image.FromFile(Path.Combine(articlefolder, namep))
             ' Width and height are stored here and written into every page in place of width=750 and
             ' height=150.
             picw = header.Image.Width
@@ -1006,7 +1006,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Chooses the output location by creating a .dat file there; its folder becomes foruda3.
+    ''' Chooses the output location by creating a .dat file there; its folder becomes outputfolder.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
@@ -1027,8 +1027,8 @@ Public Class Form1
         FileClose(FileNum13)
 
         hozonsakif = TextBox8.Text
-        finditi5 = hozonsakif.LastIndexOfAny(findmozi3)
-        foruda3 = hozonsakif.Remove(finditi5, hozonsakif.Length - finditi5)
+        outputseparator = hozonsakif.LastIndexOfAny(pathseparators)
+        outputfolder = hozonsakif.Remove(outputseparator, hozonsakif.Length - outputseparator)
 
     End Sub
 
