@@ -44,7 +44,6 @@ Public Class Form1
     End Sub
 
     Dim FileNum2 As Integer
-    Dim myStream2 As String
     Dim strBuff2 As String
 
     Dim FileNum3 As Integer
@@ -57,7 +56,6 @@ Public Class Form1
 
     Dim FileNum5 As Integer
     Dim mystream5 As String
-    Dim strbuff5 As String
 
     Dim FileNum6 As Integer
     Dim mystream6 As String
@@ -65,31 +63,22 @@ Public Class Form1
 
     Dim FileNum7 As Integer
     Dim mystream7 As String
-    Dim strbuff7 As String
 
     Dim FileNum8 As Integer
     Dim mystream8 As String
-    Dim strbuff8 As String
 
     Dim FileNum9 As Integer
     Dim mystream9 As String
-    Dim strbuff9 As String
 
     Dim FileNum10 As Integer
     Dim mystream10 As String
-    Dim strbuff10 As String
 
     Dim FileNum11 As Integer
     Dim mystream11 As String
     Dim strbuff11 As String
 
-    Dim FileNum12 As Integer
-    Dim mystream12 As String
-    Dim strbuff12 As String
-
     Dim FileNum13 As Integer
     Dim mystream13 As String
-    Dim strbuff13 As String
 
     Dim FileNum14 As Integer
     Dim mystream14 As String
@@ -97,7 +86,6 @@ Public Class Form1
 
     Dim FileNum15 As Integer
     Dim mystream15 As String
-    Dim strbuff15 As String
 
     Dim datahozon As String
     Dim strnumber As Integer
@@ -200,8 +188,6 @@ Public Class Form1
                 ' exists does nothing.
                 Directory.CreateDirectory(outputfolder & "\" & websitesub)
 
-                Dim syoki As String
-                syoki = Textsyoki.Text
                 Dim cds As String = Nothing
                 Dim cd1 As String = Nothing
                 Dim cd2 As String = Nothing
